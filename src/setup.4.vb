@@ -308,9 +308,10 @@ Partial Public Class setup
                 End If
             End If
             ' The partial line is re-checked on every character, so the loop stops as soon as the
-            ' end label has been read, with ZeilenStart at the start of that label's line.
+            ' label's name has been read, before its colon, with ZeilenStart at the start of that
+            ' label's line.
             If i > ZeilenStart Then ' to avoid error-mesage substring > String Size
-                found = find_position(Inhalt.Substring(ZeilenStart, i - ZeilenStart), "end_speedprogression:")
+                found = find_position(Inhalt.Substring(ZeilenStart, i - ZeilenStart), "end_speedprogression")
             Else
                 found = 0
             End If

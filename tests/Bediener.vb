@@ -13,10 +13,12 @@ Public Class Bediener
     Implements IDisposable
 
     Public Shared ReadOnly Programmordner As String = Application.StartupPath
-    Public ReadOnly Arbeitsordner As String = Path.Combine(Path.GetTempPath(), "taldevel-" & Guid.NewGuid().ToString("N"))
+    ' The folder stays, as Mono's file dialog opens in the folder it was last used in.
+    Public Shared ReadOnly Arbeitsordner As String = Path.Combine(Programmordner, "arbeit")
     Public ReadOnly Meldungen As New List(Of String)
     Public Form As TaldeVel.setup
     Private ReadOnly dateinamen As New Queue(Of String)
+    ' A dialog that has its answer is closing; Mono shows the same file dialog form again on the next click.
     Private ReadOnly beantwortet As New HashSet(Of Form)
     Private WithEvents takt As New Timer With {.Interval = 50}
 
@@ -26,9 +28,14 @@ Public Class Bediener
         For Each speicher In Directory.GetFiles(Programmordner, "attiny2313.*")
             File.Delete(speicher)
         Next
+        If Directory.Exists(Arbeitsordner) Then Directory.Delete(Arbeitsordner, True)
         Directory.CreateDirectory(Arbeitsordner)
         takt.Start()
         Form = TaldeVel.My.MyProject.Forms.setup
+        ' As the user would go there first: Mono's dialogs otherwise open in the folder they were last
+        ' used in, and fail where that is gone.
+        Form.OpenFileDialog1.InitialDirectory = Arbeitsordner
+        Form.SaveFileDialog1.InitialDirectory = Arbeitsordner
         Form.Show()
     End Sub
 
@@ -49,6 +56,7 @@ Public Class Bediener
 
     ''' <summary>Clicks the menu item, answering its file dialogs with these names in turn.</summary>
     Public Sub Klick(ByVal eintrag As ToolStripItem, ParamArray namen() As String)
+        beantwortet.Clear()
         For Each name In namen
             dateinamen.Enqueue(name)
         Next
@@ -67,23 +75,27 @@ Public Class Bediener
                 Case "DialogForm"
                     beantwortet.Add(dialog)
                     If dateinamen.Count = 0 Then
-                        CType(dialog.CancelButton, Button).PerformClick()
+                        Klicken(dialog.CancelButton)
                     Else
                         dialog.Controls.OfType(Of ComboBox).First(Function(feld) feld.DropDownStyle = ComboBoxStyle.DropDown).Text = dateinamen.Dequeue()
-                        CType(dialog.AcceptButton, Button).PerformClick()
+                        Klicken(dialog.AcceptButton)
                     End If
                 Case "MessageBoxForm"
                     beantwortet.Add(dialog)
                     Meldungen.Add(CStr(dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)))
-                    dialog.Controls.OfType(Of Button).First().PerformClick()
+                    Klicken(dialog.Controls.OfType(Of Button).First())
             End Select
         Next
+    End Sub
+
+    ' The click runs after the tick, so that a dialog it opens is answered by the next tick.
+    Private Sub Klicken(ByVal knopf As Button)
+        knopf.BeginInvoke(New MethodInvoker(AddressOf knopf.PerformClick))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         takt.Stop()
         TaldeVel.My.MyProject.Forms.setup = Nothing
         TaldeVel.My.MyProject.Forms.Dialog1 = Nothing
-        Directory.Delete(Arbeitsordner, True)
     End Sub
 End Class

@@ -1,4 +1,4 @@
-; ZendaTia Beispielkonfiguration fuer die Tests
+; ZendaTia Beispielkonfiguration für die Tests
 .include "tn2313def.inc"
 
 .equ Tachopulse=1
@@ -53,4 +53,5 @@ reset:
 speedprogression:
 .db 60, 90
 .db 120, 80
+.db 150, 70
 end_speedprogression:

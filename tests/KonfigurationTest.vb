@@ -1,0 +1,114 @@
+Imports System.IO
+
+Public Class KonfigurationTest
+
+    Private Shared Function Tabelle(ByVal form As TaldeVel.setup) As String
+        Return String.Join(" ", form.ProgressionTable.Rows.Cast(Of DataGridViewRow).
+            Where(Function(zeile) Not zeile.IsNewRow).
+            Select(Function(zeile) zeile.Cells(0).Value & "/" & zeile.Cells(1).Value))
+    End Function
+
+    ' Mono's grid drops an edit that is made through its editing control when the current cell moves,
+    ' so the entry is put into the cell.
+    Private Shared Sub Eingeben(ByVal tabelle As DataGridView, ByVal zeile As Integer, ByVal spalte As Integer, ByVal wert As String)
+        tabelle.CurrentCell = tabelle.Rows(zeile).Cells(spalte)
+        tabelle.CurrentCell.Value = wert
+    End Sub
+
+    <Fact>
+    Public Sub LoadFillsEveryTab()
+        Using bediener As New Bediener()
+            Dim form = bediener.Form
+            bediener.Laden(bediener.Beispiel("oeler.asm"))
+
+            Assert.Empty(bediener.Meldungen)
+            Assert.Equal("ZendaTia Setup Tool: oeler.asm", form.Text)
+            Assert.Equal({1D, 333D, 1.98D, 3D, 15D, 1D},
+                         {form.tacho.Value, form.Intervall_Box.Value, form.radumfang.Value, form.Offset_box.Value, form.ReedDelay_box.Value, form.Delay_automatic_box.Value})
+            Assert.Equal({5D, 1D, 4D, 10D, 2D, 0.75D, 8D, 100D, 1D, 66D, 5D, 2D, 50D, 50D, 50D, 200D, 200D},
+                         {form.rstrecke_box.Value, form.tstrecke_box.Value, form.pumpstoesse_box.Value, form.NoSignal_box.Value, form.NotIntervall_box.Value,
+                          form.sleep_box.Value, form.PumpCross_Box.Value, form.WegCross_Box.Value, form.PumpNormal_Box.Value, form.WegRegen_Box.Value,
+                          form.RegenDelay_box.Value, form.PumpRegen_Box.Value, form.PumpTest_box.Value, form.PumpOn_Test_Box.Value, form.PumpOff_Test_Box.Value,
+                          form.PumpOn_Box.Value, form.PumpOff_Box.Value})
+            Assert.Equal({True, True, False, True, False, True, False, True, False, True, False, False, True, False, True, False, False},
+                         {form.ExtraOelen.Checked, form.AddRain.Checked, form.CrossSofortPumpen.Checked, form.Speedprogression.Checked,
+                          form.Blink_NotLauf.Checked, form.Notlauf.Checked, form.Notlauf_Dynamisch.Checked, form.LED_Test.Checked,
+                          form.BlinkRain_for_Cross.Checked, form.Blink_2sek_Regen.Checked, form.Blink_15sek_Regen.Checked, form.Blink_2sek_Cross.Checked,
+                          form.Blink_15sek_Cross.Checked, form.checkBox_CrossTaster.Checked, form.Reed_Delay_automatic.Checked,
+                          form.Reed_Delay_On.Checked, form.Reed_Delay_Off.Checked})
+            Assert.Equal("60/90 120/80 150/70", Tabelle(form))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoadClampsOutOfRangeValuesAndReportsMissingOnes()
+        Using bediener As New Bediener()
+            Dim form = bediener.Form
+            bediener.Laden(bediener.Beispiel("zu_gross.asm", ".equ PumpOn=200", ".equ PumpOn=300"))
+            Assert.Empty(bediener.Meldungen)
+            Assert.Equal(255D, form.PumpOn_Box.Value)
+            Assert.Equal("ZendaTia Setup Tool: zu_gross.asm (geändert)", form.Text)
+
+            bediener.Laden(bediener.Beispiel("ohne.asm", ".equ PumpCross=8" & vbCrLf, ""))
+            Assert.Equal({"Variable ""PumpCross"" nicht gefunden," & Chr(13) & "falsche Datei?"}, bediener.Meldungen)
+            Assert.False(form.PumpCross_Box.Enabled)
+            Assert.True(form.WegCross_Box.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditRecomputesTheLinkedValuesAndSortsTheTable()
+        Using bediener As New Bediener()
+            Dim form = bediener.Form
+            ' The table's tab is shown first: Mono's grid, shown for the first time after rows were
+            ' added to it, raises RowsRemoved while its last row reads empty.
+            form.TabControl1.SelectedTab = form.Geschwindigkeitsprogression
+            bediener.Laden(bediener.Beispiel("oeler.asm"))
+
+            form.Intervall_Box.Value = 400
+            Assert.Contains("OffSet: 7" & Chr(13), form.label_debug.Text)
+            Assert.Contains("Radkonstante :202" & Chr(13), form.label_debug.Text)
+            Assert.Equal(3200D, form.Hex_schalter.Rows(1).Cells(1).Value)
+            Assert.Equal(3600D, form.Hex_schalter.Rows(2).Cells(1).Value)
+            Assert.EndsWith("(geändert)", form.Text)
+
+            Eingeben(form.ProgressionTable, 1, 0, "60")
+            Eingeben(form.ProgressionTable, 2, 0, "30")
+            form.Button2.PerformClick()
+            Assert.Equal("30/70 60/90", Tabelle(form))
+
+            form.TabControl1.SelectedTab = form.Radumfang_Tachoimpulse
+            form.radumfang.Value = 2.5D
+            form.Reifenbreite.Value = 180
+            form.Querschnitt.Value = 55
+            form.Felgendurchmesser.Value = 17
+            form.berechne_radumfang.PerformClick()
+            Assert.Equal(1.98D, form.radumfang.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheChangesAndTheTableBackIntoTheSource()
+        Using bediener As New Bediener()
+            Dim form = bediener.Form
+            Dim quelle = bediener.Beispiel("oeler.asm")
+            bediener.Laden(quelle)
+            form.PumpCross_Box.Value = 12
+            Assert.Equal("ZendaTia Setup Tool: oeler.asm (geändert)", form.Text)
+
+            Dim ziel = bediener.Datei("neu.asm")
+            bediener.Klick(form.KonfigurationSpeichernToolStripMenuItem, ziel)
+            Assert.Equal("ZendaTia Setup Tool: neu.asm", form.Text)
+            ' Byte for byte the source, in its own code page and line ends, with only the change.
+            Assert.Equal(System.Text.Encoding.GetEncoding(1252).GetString(File.ReadAllBytes(quelle)).Replace("PumpCross=8", "PumpCross=12"),
+                         System.Text.Encoding.GetEncoding(1252).GetString(File.ReadAllBytes(ziel)))
+            Assert.Equal(&H3B, File.ReadAllBytes(ziel)(0))
+
+            bediener.Laden(ziel)
+            Assert.Equal(12D, form.PumpCross_Box.Value)
+            Assert.Equal("60/90 120/80 150/70", Tabelle(form))
+            Assert.Equal("ZendaTia Setup Tool: neu.asm", form.Text)
+        End Using
+    End Sub
+
+End Class

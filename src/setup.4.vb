@@ -335,7 +335,7 @@ Partial Public Class setup
     End Sub
 
     '-----------------------------HexDatei Erstellen----------------------------
-    Private Function HexDateiErstellenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) As String
+    Private Function HexDateiErstellenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) As String Handles HexDateiErstellenToolStripMenuItem.Click
 
 
         Dim bat As StreamWriter

@@ -14,4 +14,12 @@ Public Class StartTest
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ProgrammBeendenClosesTheWindow()
+        Using bediener As New Bediener()
+            bediener.Klick(bediener.Form.TaldeVelBeendenToolStripMenuItem)
+            Assert.True(bediener.Form.IsDisposed)
+        End Using
+    End Sub
+
 End Class

@@ -54,6 +54,13 @@ Public Class Bediener
         Return Path.Combine(Arbeitsordner, name)
     End Function
 
+    ''' <summary>The rows of the progression table, as "speed/percent" with a blank between.</summary>
+    Public Function Tabelle() As String
+        Return String.Join(" ", Form.ProgressionTable.Rows.Cast(Of DataGridViewRow).
+            Where(Function(zeile) Not zeile.IsNewRow).
+            Select(Function(zeile) zeile.Cells(0).Value & "/" & zeile.Cells(1).Value))
+    End Function
+
     ''' <summary>Clicks the menu item, answering its file dialogs with these names in turn.</summary>
     Public Sub Klick(ByVal eintrag As ToolStripItem, ParamArray namen() As String)
         beantwortet.Clear()

@@ -64,8 +64,7 @@ Public Class ChipTest
                           form.ExtraOelen.Checked, form.AddRain.Checked, form.Speedprogression.Checked, form.CrossSofortPumpen.Checked,
                           form.Blink_NotLauf.Checked, form.LED_Test.Checked, form.BlinkRain_for_Cross.Checked, form.Blink_2sek_Cross.Checked,
                           form.Blink_15sek_Cross.Checked, form.Blink_2sek_Regen.Checked, form.Blink_15sek_Regen.Checked, form.checkBox_CrossTaster.Checked})
-            Assert.Equal({"50", "95", "100", "85"}, form.ProgressionTable.Rows.Cast(Of DataGridViewRow).Where(Function(zeile) Not zeile.IsNewRow).
-                         SelectMany(Function(zeile) {CStr(zeile.Cells(0).Value), CStr(zeile.Cells(1).Value)}))
+            Assert.Equal("50/95 100/85", bediener.Tabelle())
             Assert.False(File.Exists(Path.Combine(Bediener.Programmordner, "eeprom.hex")))
         End Using
     End Sub

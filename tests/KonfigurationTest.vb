@@ -2,12 +2,6 @@ Imports System.IO
 
 Public Class KonfigurationTest
 
-    Private Shared Function Tabelle(ByVal form As TaldeVel.setup) As String
-        Return String.Join(" ", form.ProgressionTable.Rows.Cast(Of DataGridViewRow).
-            Where(Function(zeile) Not zeile.IsNewRow).
-            Select(Function(zeile) zeile.Cells(0).Value & "/" & zeile.Cells(1).Value))
-    End Function
-
     ' Mono's grid drops an edit that is made through its editing control when the current cell moves,
     ' so the entry is put into the cell.
     Private Shared Sub Eingeben(ByVal tabelle As DataGridView, ByVal zeile As Integer, ByVal spalte As Integer, ByVal wert As String)
@@ -36,7 +30,7 @@ Public Class KonfigurationTest
                           form.BlinkRain_for_Cross.Checked, form.Blink_2sek_Regen.Checked, form.Blink_15sek_Regen.Checked, form.Blink_2sek_Cross.Checked,
                           form.Blink_15sek_Cross.Checked, form.checkBox_CrossTaster.Checked, form.Reed_Delay_automatic.Checked,
                           form.Reed_Delay_On.Checked, form.Reed_Delay_Off.Checked})
-            Assert.Equal("60/90 120/80 150/70", Tabelle(form))
+            Assert.Equal("60/90 120/80 150/70", bediener.Tabelle())
         End Using
     End Sub
 
@@ -75,7 +69,7 @@ Public Class KonfigurationTest
             Eingeben(form.ProgressionTable, 1, 0, "60")
             Eingeben(form.ProgressionTable, 2, 0, "30")
             form.Button2.PerformClick()
-            Assert.Equal("30/70 60/90", Tabelle(form))
+            Assert.Equal("30/70 60/90", bediener.Tabelle())
 
             form.TabControl1.SelectedTab = form.Radumfang_Tachoimpulse
             form.radumfang.Value = 2.5D
@@ -106,7 +100,7 @@ Public Class KonfigurationTest
 
             bediener.Laden(ziel)
             Assert.Equal(12D, form.PumpCross_Box.Value)
-            Assert.Equal("60/90 120/80 150/70", Tabelle(form))
+            Assert.Equal("60/90 120/80 150/70", bediener.Tabelle())
             Assert.Equal("ZendaTia Setup Tool: neu.asm", form.Text)
         End Using
     End Sub

@@ -13,7 +13,7 @@ Public Class Bediener
     Implements IDisposable
 
     Public Shared ReadOnly Programmordner As String = Application.StartupPath
-    ' The folder stays, as Mono's file dialog opens in the folder it was last used in.
+    ' Emptied for each test.
     Public Shared ReadOnly Arbeitsordner As String = Path.Combine(Programmordner, "arbeit")
     Public ReadOnly Meldungen As New List(Of String)
     Public Form As TaldeVel.setup

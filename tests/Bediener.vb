@@ -21,6 +21,8 @@ Public Class Bediener
     ' A dialog that has its answer is closing; Mono shows the same file dialog form again on the next click.
     Private ReadOnly beantwortet As New HashSet(Of Form)
     Private WithEvents takt As New Timer With {.Interval = 50}
+    ' A dialog still open by then is closed, so that a click that goes wrong fails its test.
+    Private frist As Date
 
     Public Sub New(Optional ByVal config As String = Nothing)
         File.Copy(Path.Combine(Programmordner, "start", "config.xml"), Path.Combine(Programmordner, "config.xml"), True)
@@ -30,6 +32,7 @@ Public Class Bediener
         Next
         If Directory.Exists(Arbeitsordner) Then Directory.Delete(Arbeitsordner, True)
         Directory.CreateDirectory(Arbeitsordner)
+        frist = Date.Now.AddSeconds(30)
         takt.Start()
         Form = TaldeVel.My.MyProject.Forms.setup
         ' As the user would go there first: Mono's dialogs otherwise open in the folder they were last
@@ -67,7 +70,9 @@ Public Class Bediener
         For Each name In namen
             dateinamen.Enqueue(name)
         Next
+        frist = Date.Now.AddSeconds(30)
         eintrag.PerformClick()
+        Assert.True(Date.Now < frist, "a dialog was left open")
         Assert.Empty(dateinamen)
     End Sub
 
@@ -77,6 +82,7 @@ Public Class Bediener
 
     Private Sub Antworten() Handles takt.Tick
         For Each dialog As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Date.Now > frist And dialog.Modal Then dialog.Close()
             If beantwortet.Contains(dialog) Then Continue For
             Select Case dialog.GetType().Name
                 Case "DialogForm"

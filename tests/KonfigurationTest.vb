@@ -59,6 +59,12 @@ Public Class KonfigurationTest
             form.TabControl1.SelectedTab = form.Geschwindigkeitsprogression
             bediener.Laden(bediener.Beispiel("oeler.asm"))
 
+            ' Hex switch 1 is Intervall * (OffSet + 1): 333 * 9 to the ten, or exact 1.98 * 168 * 9.
+            Assert.Equal(3000D, form.Hex_schalter.Rows(1).Cells(1).Value)
+            form.show_correct_values.Checked = True
+            Assert.Equal(2993.76D, form.Hex_schalter.Rows(1).Cells(1).Value)
+            form.show_correct_values.Checked = False
+
             form.Intervall_Box.Value = 400
             Assert.Contains("OffSet: 7" & Chr(13), form.label_debug.Text)
             Assert.Contains("Radkonstante :202" & Chr(13), form.label_debug.Text)
@@ -78,6 +84,35 @@ Public Class KonfigurationTest
             form.Felgendurchmesser.Value = 17
             form.berechne_radumfang.PerformClick()
             Assert.Equal(1.98D, form.radumfang.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OptionsSwitchTheirBoxesAndQuarterUnitsSnap()
+        Using bediener As New Bediener()
+            Dim form = bediener.Form
+            bediener.Laden(bediener.Beispiel("oeler.asm"))
+
+            form.Notlauf_Dynamisch.Checked = True
+            Assert.False(form.NotIntervall_box.Enabled)
+            Assert.EndsWith("(geändert)", form.Text)
+            form.Notlauf.Checked = False
+            Assert.False(form.NoSignal_box.Enabled)
+            Assert.False(form.Notlauf_Dynamisch.Enabled)
+            Assert.Equal(30D, form.sleep_box.Maximum)
+            form.Notlauf.Checked = True
+            Assert.Equal(9D, form.sleep_box.Maximum)
+            Assert.False(form.NotIntervall_box.Enabled)
+
+            form.ExtraOelen.Checked = False
+            Assert.False(form.rstrecke_box.Enabled Or form.tstrecke_box.Enabled Or form.pumpstoesse_box.Enabled)
+            form.Reed_Delay_Off.Checked = True
+            Assert.False(form.ReedDelay_box.Enabled)
+            Assert.False(form.Delay_automatic_box.Enabled)
+
+            form.NoSignal_box.Value = 2.6D
+            Assert.Equal(2.5D, form.NoSignal_box.Value)
+            Assert.Equal(1.5D, form.sleep_box.Maximum)
         End Using
     End Sub
 

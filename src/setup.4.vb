@@ -524,7 +524,12 @@ Partial Public Class setup
 
     Private Sub ProgressionTable_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ProgressionTable.CellEndEdit
         ' Shows the value held in speed, so the parsed or capped number replaces the typed text.
-        If Not cleared Then ProgressionTable.Rows(cell.Y).Cells(cell.X).Value = speed(cell.X, cell.Y + 1)
+        ' Mono raises CellEndEdit before CellLeave, so the typed text is read into speed here first.
+        ' In Mono's new-row line the typed text reaches the cell only after this event, and is left there.
+        If Not cleared AndAlso Not ProgressionTable.Rows(cell.Y).IsNewRow Then
+            ProgressionTable_CellLeave(sender, e)
+            ProgressionTable.Rows(cell.Y).Cells(cell.X).Value = speed(cell.X, cell.Y + 1)
+        End If
     End Sub
 
     Private Sub ProgressionTable_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ProgressionTable.CellLeave

@@ -2,11 +2,12 @@ Imports System.IO
 
 Public Class KonfigurationTest
 
-    ' Mono's grid drops an edit that is made through its editing control when the current cell moves,
-    ' so the entry is put into the cell.
+    ' As the user types into a cell of the grid and presses Enter.
     Private Shared Sub Eingeben(ByVal tabelle As DataGridView, ByVal zeile As Integer, ByVal spalte As Integer, ByVal wert As String)
         tabelle.CurrentCell = tabelle.Rows(zeile).Cells(spalte)
-        tabelle.CurrentCell.Value = wert
+        tabelle.BeginEdit(True)
+        tabelle.EditingControl.Text = wert
+        GetType(DataGridView).GetMethod("ProcessEnterKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tabelle, {Keys.Enter})
     End Sub
 
     <Fact>
@@ -51,12 +52,9 @@ Public Class KonfigurationTest
     End Sub
 
     <Fact>
-    Public Sub EditRecomputesTheLinkedValuesAndSortsTheTable()
+    Public Sub EditRecomputesTheLinkedValues()
         Using bediener As New Bediener()
             Dim form = bediener.Form
-            ' The table's tab is shown first: Mono's grid, shown for the first time after rows were
-            ' added to it, raises RowsRemoved while its last row reads empty.
-            form.TabControl1.SelectedTab = form.Geschwindigkeitsprogression
             bediener.Laden(bediener.Beispiel("oeler.asm"))
 
             ' Hex switch 1 is Intervall * (OffSet + 1): 333 * 9 to the ten, or exact 1.98 * 168 * 9.
@@ -72,11 +70,6 @@ Public Class KonfigurationTest
             Assert.Equal(3600D, form.Hex_schalter.Rows(2).Cells(1).Value)
             Assert.EndsWith("(geändert)", form.Text)
 
-            Eingeben(form.ProgressionTable, 1, 0, "60")
-            Eingeben(form.ProgressionTable, 2, 0, "30")
-            form.Button2.PerformClick()
-            Assert.Equal("30/70 60/90", bediener.Tabelle())
-
             form.TabControl1.SelectedTab = form.Radumfang_Tachoimpulse
             form.radumfang.Value = 2.5D
             form.Reifenbreite.Value = 180
@@ -84,6 +77,28 @@ Public Class KonfigurationTest
             form.Felgendurchmesser.Value = 17
             form.berechne_radumfang.PerformClick()
             Assert.Equal(1.98D, form.radumfang.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TableEditsAreCappedSortedAndSaved()
+        Using bediener As New Bediener()
+            Dim form = bediener.Form
+            bediener.Laden(bediener.Beispiel("oeler.asm"))
+            form.TabControl1.SelectedTab = form.Geschwindigkeitsprogression
+
+            ' The percentage is capped at 252 / Rad * 100, with Rad 168 at 150.
+            Eingeben(form.ProgressionTable, 2, 0, "160")
+            Eingeben(form.ProgressionTable, 3, 0, "30")
+            Eingeben(form.ProgressionTable, 3, 1, "300")
+            form.Button2.PerformClick()
+            Assert.Equal("30/150 60/90 120/80 160/70", bediener.Tabelle())
+
+            form.ProgressionTable.Rows.RemoveAt(1)
+            Dim ziel = bediener.Datei("neu.asm")
+            bediener.Klick(form.KonfigurationSpeichernToolStripMenuItem, ziel)
+            Assert.Contains("speedprogression:" & vbCrLf & ".db 30, 150" & vbCrLf & ".db 120, 80" & vbCrLf & ".db 160, 70" & vbCrLf & "end_speedprogression:",
+                            File.ReadAllText(ziel))
         End Using
     End Sub
 

@@ -3,6 +3,7 @@ Public Class StartTest
     <Fact>
     Public Sub MainWindowListsTheAdaptersAndNamesTheHexSwitchRows()
         Using bediener As New Bediener()
+            Assert.Equal("ZendaTia Setup Tool", bediener.Form.Text)
             Assert.Equal({"USBasp"}, bediener.Form.Adapterbox.Items.Cast(Of String))
             Assert.Equal("USBasp", bediener.Form.Adapterbox.SelectedItem)
             Assert.Equal("usbasp", bediener.Form.avrdude_name)

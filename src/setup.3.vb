@@ -434,10 +434,10 @@ Partial Public Class setup
                     NoSignal = CInt(NoSignal_box.Maximum * 4)
                     set_filechanged(True)
                 End If
-                ' Sets sleep's upper limit one below NoSignal_box.Value as it stands at this
-                ' point. The sleep block below clamps against this limit, so this step must stay
-                ' ahead of it.
-                sleep_box.Maximum = NoSignal_box.Value - 1
+                ' Sets sleep's upper limit one below the NoSignal just read, in the box's units.
+                ' The sleep block below clamps against this limit, so this step must stay ahead
+                ' of it.
+                sleep_box.Maximum = NoSignal / 4 - 1
             Else
                 NoSignal = 40
                 set_filechanged(True)

@@ -513,7 +513,7 @@ Partial Public Class setup
         ' That sum is multiplied by 3.14 and divided by 100. A 17 inch rim with a 180/55 tyre
         ' gives 43.18 + 19.8 = 62.98, then * 3.14 / 100 = 1.98.
         umfang = Math.Round((Felgendurchmesser.Value * 2.54 + Reifenbreite.Value / 10 * Querschnitt.Value / 50) * 3.14 / 100, 2)
-        If umfang < radumfang.Minimum Then Intervall_Box.Maximum = Math.Round(umfang * 255)
+        If umfang < radumfang.Minimum Then umfang = radumfang.Minimum
         umfang = umfang + 1
         radumfang.Value = Math.Round(umfang - 1, 2)
     End Sub

@@ -39,9 +39,10 @@ Public Class KonfigurationTest
     Public Sub LoadClampsOutOfRangeValuesAndReportsMissingOnes()
         Using bediener As New Bediener()
             Dim form = bediener.Form
-            bediener.Laden(bediener.Beispiel("zu_gross.asm", ".equ PumpOn=200", ".equ PumpOn=300"))
+            ' Sleep 12 stays below the loaded NoSignal of 15, not the 10 shown before.
+            bediener.Laden(bediener.Beispiel("zu_gross.asm", ".equ PumpOn=200", ".equ PumpOn=300", ".equ NoSignal=40", ".equ NoSignal=60", ".equ SleepMode=3", ".equ SleepMode=48"))
             Assert.Empty(bediener.Meldungen)
-            Assert.Equal(255D, form.PumpOn_Box.Value)
+            Assert.Equal({255D, 15D, 12D}, {form.PumpOn_Box.Value, form.NoSignal_box.Value, form.sleep_box.Value})
             Assert.Equal("ZendaTia Setup Tool: zu_gross.asm (geändert)", form.Text)
 
             bediener.Laden(bediener.Beispiel("ohne.asm", ".equ PumpCross=8" & vbCrLf, ""))
@@ -77,6 +78,14 @@ Public Class KonfigurationTest
             form.Felgendurchmesser.Value = 17
             form.berechne_radumfang.PerformClick()
             Assert.Equal(1.98D, form.radumfang.Value)
+
+            ' Intervall 400 puts the least circumference at 400 / 255 + 0.01; a 15 inch rim with 80/35 gives 1.37.
+            bediener.Laden(bediener.Beispiel("gross.asm", ".equ Intervall=333", ".equ Intervall=400", ".equ Rad=168", ".equ Rad=202"))
+            form.Reifenbreite.Value = 80
+            form.Querschnitt.Value = 35
+            form.Felgendurchmesser.Value = 15
+            form.berechne_radumfang.PerformClick()
+            Assert.Equal(1.58D, form.radumfang.Value)
         End Using
     End Sub
 

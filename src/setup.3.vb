@@ -33,6 +33,8 @@ Partial Public Class setup
             ' back to a fixed default otherwise.
             tacho.Enabled = False
             radumfang.Enabled = umfang_direkt.Checked
+            umfang_direkt.Enabled = False
+            berechne_radumfang.Enabled = False
             Querschnitt.Enabled = False
             Felgendurchmesser.Enabled = False
             Reifenbreite.Enabled = False
@@ -61,6 +63,8 @@ Partial Public Class setup
             Speedprogression.Enabled = False
             Reed_Delay_On.Enabled = False
             Reed_Delay_Off.Enabled = False
+            Reed_Delay_automatic.Enabled = False
+            ExtraOelen.Enabled = False
             AddRain.Enabled = False
             CrossSofortPumpen.Enabled = False
             checkBox_CrossTaster.Enabled = False

@@ -811,9 +811,7 @@ Partial Public Class setup
                 ' which leads to the Catch.
                 knoten.ParentNode.Attributes("aktiv").Value = "0"
             Catch
-                ' RemoveAll drops every other attribute on that Adapter element before "aktiv" is
-                ' added.
-                knoten.ParentNode.Attributes.RemoveAll()
+                ' The other attributes on that Adapter element stay; "aktiv" is added beside them.
                 knoten.ParentNode.Attributes.Append(xml.CreateAttribute("aktiv"))
                 knoten.ParentNode.Attributes("aktiv").Value = "0"
             End Try

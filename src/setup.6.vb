@@ -53,8 +53,9 @@ Partial Public Class setup
             ' of eeprom.hex depend on this wait.
             Shell(path & "\load_eeprom.bat", 1, True)
             My.Computer.FileSystem.DeleteFile(path & "\load_eeprom.bat")
+            Dim StreamIn As StreamReader = Nothing
             Try
-                Dim StreamIn As New StreamReader(path & "\eeprom.hex", System.Text.Encoding.Default)
+                StreamIn = New StreamReader(path & "\eeprom.hex", System.Text.Encoding.Default)
                 Dim n As String
                 n = StreamIn.ReadLine
                 ziel = True
@@ -176,6 +177,9 @@ Partial Public Class setup
                 StreamIn.Close()
                 My.Computer.FileSystem.DeleteFile(path & "\eeprom.hex")
             Catch ex As Exception
+                ' A file left from this failed read must not be read as the next one.
+                If StreamIn IsNot Nothing Then StreamIn.Close()
+                If My.Computer.FileSystem.FileExists(path & "\eeprom.hex") Then My.Computer.FileSystem.DeleteFile(path & "\eeprom.hex")
                 MessageBox.Show("Es gab einen Fehler beim Auslesen des ZendaTia," & vbCr & "bitte nocheinmal versuchen.")
             End Try
         Else

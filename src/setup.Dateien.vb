@@ -84,9 +84,9 @@ Partial Public Class setup
             updatevalue("#define enable_led_test(", Convert.ToInt32(Enable_LED_Test)) 'value
             updatevalue("#define enable_blinkrain_for_cross(", Convert.ToInt32(Enable_BlinkRain_for_Cross)) 'value
             updatevalue("#define enable_blink2sek_extregenled(", Convert.ToInt32(Enable_Blink2sek_extRegenLED)) 'value
-            updatevalue("#define enable_blink15sek_extregenled(", Convert.ToInt32(Enable_Blink5sek_extRegenLED)) 'value
+            updatevalue("#define enable_blink15sek_extregenled(", Convert.ToInt32(Enable_Blink15sek_extRegenLED)) 'value
             updatevalue("#define enable_blink2sek_crossled(", Convert.ToInt32(Enable_Blink2sek_CrossLED)) 'value
-            updatevalue("#define enable_blink15sek_crossled(", Convert.ToInt32(Enable_Blink5sek_CrossLED)) 'value
+            updatevalue("#define enable_blink15sek_crossled(", Convert.ToInt32(Enable_Blink15sek_CrossLED)) 'value
             updatevalue("#define CrossMode_Taster(", Convert.ToInt32(CrossTaster))
             schreibe_speedprogression()
 
@@ -488,8 +488,8 @@ Partial Public Class setup
     End Sub
 
     Private Sub Blink_15sek_Regen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Blink_15sek_Regen.CheckedChanged
-        If Enable_Blink5sek_extRegenLED <> Blink_15sek_Regen.Checked Then set_filechanged(True)
-        Enable_Blink5sek_extRegenLED = Blink_15sek_Regen.Checked
+        If Enable_Blink15sek_extRegenLED <> Blink_15sek_Regen.Checked Then set_filechanged(True)
+        Enable_Blink15sek_extRegenLED = Blink_15sek_Regen.Checked
     End Sub
 
     Private Sub Blink_2sek_Cross_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Blink_2sek_Cross.CheckedChanged
@@ -498,8 +498,8 @@ Partial Public Class setup
     End Sub
 
     Private Sub Blink_15sek_Cross_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Blink_15sek_Cross.CheckedChanged
-        If Enable_Blink5sek_CrossLED <> Blink_15sek_Cross.Checked Then set_filechanged(True)
-        Enable_Blink5sek_CrossLED = Blink_15sek_Cross.Checked
+        If Enable_Blink15sek_CrossLED <> Blink_15sek_Cross.Checked Then set_filechanged(True)
+        Enable_Blink15sek_CrossLED = Blink_15sek_Cross.Checked
     End Sub
 
     Private Sub umfang_direkt_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles umfang_direkt.CheckedChanged
@@ -518,7 +518,7 @@ Partial Public Class setup
         radumfang.Value = Math.Round(umfang - 1, 2)
     End Sub
 
-    Private Sub ProgressionTable_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ProgressionTable.CellEnter
+    Private Sub ProgressionTable_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ProgressionTable.CellEnter
         cell = ProgressionTable.CurrentCellAddress
     End Sub
 

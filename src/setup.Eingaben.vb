@@ -582,10 +582,10 @@ Partial Public Class setup
     End Sub
 
     ''' <summary>
-    ''' Handles RowsRemoved despite its name. It does nothing while cleared is True, nor for the
-    ''' grid's new-row line, which Mono removes with RowIndex at RowCount.
+    ''' It does nothing while cleared is True, nor for the grid's new-row line, which Mono removes
+    ''' with RowIndex at RowCount.
     ''' </summary>
-    Private Sub ProgressionTable_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles ProgressionTable.RowsRemoved
+    Private Sub ProgressionTable_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles ProgressionTable.RowsRemoved
         If cleared <> True And e.RowIndex < ProgressionTable.RowCount Then
 
             ' /*geändert mit v1.06*/

@@ -3,7 +3,7 @@ Imports System.Text.Encoding
 Partial Public Class setup
     Inherits System.Windows.Forms.Form
 
-    Private Sub KonfigurationLadenToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KonfigurationLadenToolStripMenuItem.Click
+    Private Sub KonfigurationLadenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KonfigurationLadenToolStripMenuItem.Click
         ' fileopened holds the numeric DialogResult: 1 is OK and 2 is Cancel. If a file is already
         ' loaded, a cancelled dialog is turned into 3. Nothing is loaded below in that case, and
         ' the value is set back to 1 at the end, so the earlier file stays in place.
@@ -96,9 +96,9 @@ Partial Public Class setup
             Enable_LED_Test = False
             Enable_BlinkRain_for_Cross = False
             Enable_Blink2sek_CrossLED = False
-            Enable_Blink5sek_CrossLED = False
+            Enable_Blink15sek_CrossLED = False
             Enable_Blink2sek_extRegenLED = False
-            Enable_Blink5sek_extRegenLED = False
+            Enable_Blink15sek_extRegenLED = False
             cleared = False
 
             ' Each key is the literal text that precedes the value in the file: .equ keys end with
@@ -285,7 +285,7 @@ Partial Public Class setup
             Else
                 Blink_2sek_Regen.Enabled = True
             End If
-            If (lies_variable(OpenFileDialog1.FileName, "#define enable_blink15sek_extregenled(", Enable_Blink5sek_extRegenLED) = False) Then
+            If (lies_variable(OpenFileDialog1.FileName, "#define enable_blink15sek_extregenled(", Enable_Blink15sek_extRegenLED) = False) Then
                 MessageBox.Show("Variable ""Enable_Blink15sek_extRegenLED"" nicht gefunden," & Chr(13) & "falsche Datei?")
             Else
                 Blink_15sek_Regen.Enabled = True
@@ -295,7 +295,7 @@ Partial Public Class setup
             Else
                 Blink_2sek_Cross.Enabled = True
             End If
-            If (lies_variable(OpenFileDialog1.FileName, "#define enable_blink15sek_crossled(", Enable_Blink5sek_CrossLED) = False) Then
+            If (lies_variable(OpenFileDialog1.FileName, "#define enable_blink15sek_crossled(", Enable_Blink15sek_CrossLED) = False) Then
                 MessageBox.Show("Variable ""Enable_Blink15sek_CrossLED"" nicht gefunden," & Chr(13) & "falsche Datei?")
             Else
                 Blink_15sek_Cross.Enabled = True
@@ -735,9 +735,9 @@ Partial Public Class setup
 
             BlinkRain_for_Cross.Checked = Enable_BlinkRain_for_Cross
             Blink_2sek_Cross.Checked = Enable_Blink2sek_CrossLED
-            Blink_15sek_Cross.Checked = Enable_Blink5sek_CrossLED
+            Blink_15sek_Cross.Checked = Enable_Blink15sek_CrossLED
             Blink_2sek_Regen.Checked = Enable_Blink2sek_extRegenLED
-            Blink_15sek_Regen.Checked = Enable_Blink5sek_extRegenLED
+            Blink_15sek_Regen.Checked = Enable_Blink15sek_extRegenLED
             checkBox_CrossTaster.Checked = CrossTaster
             ' The table rows were cleared at the start of this load, before lies_speedprogression
             ' ran.

@@ -49,9 +49,9 @@ Partial Public Class setup
     Dim Enable_LED_Test As Boolean
     Dim Enable_BlinkRain_for_Cross As Boolean
     Dim Enable_Blink2sek_CrossLED As Boolean
-    Dim Enable_Blink5sek_CrossLED As Boolean
+    Dim Enable_Blink15sek_CrossLED As Boolean
     Dim Enable_Blink2sek_extRegenLED As Boolean
-    Dim Enable_Blink5sek_extRegenLED As Boolean
+    Dim Enable_Blink15sek_extRegenLED As Boolean
     ''' <summary>
     ''' Boolean fields start as False, so every option below is off until it is set from a loaded
     ''' configuration or the form.

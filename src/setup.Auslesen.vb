@@ -51,7 +51,7 @@ Partial Public Class setup
             ' Wait = True blocks until the batch window closes, and the "pause" line keeps that
             ' window open so the avrdude output can be read. Both the deletion below and the read
             ' of eeprom.hex depend on this wait.
-            Shell(path & "\load_eeprom.bat", 1, True)
+            Shell(path & "\load_eeprom.bat", AppWinStyle.NormalFocus, True)
             My.Computer.FileSystem.DeleteFile(path & "\load_eeprom.bat")
             Dim StreamIn As StreamReader = Nothing
             Try
@@ -209,7 +209,7 @@ Partial Public Class setup
                 End If
                 StreamOut.WriteLine("pause")
                 StreamOut.Close()
-                Shell(dateiout & "bat", 1, True)
+                Shell(dateiout & "bat", AppWinStyle.NormalFocus, True)
                 My.Computer.FileSystem.DeleteFile(dateiout & "bat")
             End If
             SaveFileDialog1.Filter = datein_typ

@@ -44,8 +44,6 @@ Partial Public Class setup
 
     Private Sub KonfigurationSpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KonfigurationSpeichernToolStripMenuItem.Click
         Dim speichern As StreamWriter
-        Dim speicherpfad As String
-        Dim ConfigFile As FileInfo
         LinkLabel1.Focus()
         If fileopened = 1 Then ' it is only possible to save if a configfile was already opened
             Button2_Click(Button2, Nothing) 'hex-table
@@ -102,9 +100,7 @@ Partial Public Class setup
                 speichern.Write(Inhalt)
                 speichern.Close()
 
-                speicherpfad = SaveFileDialog1.FileName()
-                ConfigFile = New FileInfo(speicherpfad)
-                config_name = ConfigFile.Name
+                config_name = New FileInfo(SaveFileDialog1.FileName).Name
                 set_filechanged(False)
             End If
         End If
@@ -597,7 +593,7 @@ Partial Public Class setup
         speed(1, 0) = 0
         Do While speed(1, 0) < speed(0, 0)
             speed(1, 0) = speed(1, 0) + 1
-            ProgressionTable.Rows.Add().ToString()
+            ProgressionTable.Rows.Add()
             ProgressionTable.Rows(speed(1, 0) - 1).Cells(0).Value = speed(0, speed(1, 0))
             ProgressionTable.Rows(speed(1, 0) - 1).Cells(1).Value = speed(1, speed(1, 0))
         Loop

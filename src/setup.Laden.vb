@@ -22,8 +22,7 @@ Partial Public Class setup
 
         ' Everything below runs only after the dialog returned OK.
         If fileopened = 1 Then
-            Dim Info As New System.IO.FileInfo(OpenFileDialog1.FileName)
-            config_name = Info.Name
+            config_name = New FileInfo(OpenFileDialog1.FileName).Name
             ' Cleared here, before any checks. Each missing or out-of-range value below sets it
             ' again, so it ends True only when this load corrected or defaulted something.
             set_filechanged(False)
@@ -316,7 +315,7 @@ Partial Public Class setup
             ' The lower bound keeps Intervall / umfang below 255, so the Rad value derived from
             ' them stays under 255. It uses Intervall as read from the file, before that value is
             ' clamped. Example: Intervall 333 gives 333 / 255 + 0.01 = 1.3159, rounded to 1.32.
-            radumfang.Minimum = CDec(Math.Round((Intervall / 255 + 0.01), 2))
+            radumfang.Minimum = Math.Round((Intervall / 255 + 0.01), 2)
             radumfang.Maximum = 10
 
             ' umfang_direkt is enabled when Rad was found, so this branch needs both Intervall and
